@@ -1,0 +1,97 @@
+Partial Class OrificeConf
+    Inherits DynamicsShared.UserControlBase
+
+#Region "Event Handler"
+#End Region
+
+#Region "Control declarations"
+    Public WithEvents cbostagcalc As System.Windows.Forms.ComboBox
+    Public WithEvents Frame1 As System.Windows.Forms.GroupBox
+	Public WithEvents txtkv As System.Windows.Forms.TextBox
+	Public WithEvents cboflwmeth As System.Windows.Forms.ComboBox
+	Public WithEvents txtalpha2 As System.Windows.Forms.TextBox
+	Public WithEvents txtalpha1 As System.Windows.Forms.TextBox
+    Public WithEvents lblkv As System.Windows.Forms.Label
+	Public WithEvents lblflwmeth As System.Windows.Forms.Label
+	Public WithEvents lblalpha2 As System.Windows.Forms.Label
+	Public WithEvents lblalpha1 As System.Windows.Forms.Label
+    Public WithEvents lblVapVisc As System.Windows.Forms.Label
+    Public WithEvents _tabOrifice_TabPage2 As System.Windows.Forms.TabPage
+    Public WithEvents frmviscosity As System.Windows.Forms.GroupBox
+    Public WithEvents txtVisB As System.Windows.Forms.TextBox
+    Public WithEvents chkLiqVisc As System.Windows.Forms.CheckBox
+    Public WithEvents txtVisA As System.Windows.Forms.TextBox
+    Public WithEvents lblB As System.Windows.Forms.Label
+    Public WithEvents lblA As System.Windows.Forms.Label
+    Public WithEvents chkKv As System.Windows.Forms.CheckBox
+    Public WithEvents frmVapVisc As System.Windows.Forms.GroupBox
+    Public WithEvents chkVapVisc As System.Windows.Forms.CheckBox
+    Public WithEvents txtVapVisc As System.Windows.Forms.TextBox
+    Public WithEvents lblrunstat As System.Windows.Forms.Label
+    Public WithEvents ChkInStagP As System.Windows.Forms.CheckBox
+    Public WithEvents _tabOrifice_TabPage0 As System.Windows.Forms.TabPage
+    Public WithEvents Frmsettings As System.Windows.Forms.GroupBox
+    Public WithEvents cbodorfuom As System.Windows.Forms.ComboBox
+    Public WithEvents txtdorf As System.Windows.Forms.TextBox
+    Public WithEvents cbodiamuom As System.Windows.Forms.ComboBox
+	Public WithEvents txtdiam As System.Windows.Forms.TextBox
+	Public WithEvents lblorf As System.Windows.Forms.Label
+	Public WithEvents lbldiam As System.Windows.Forms.Label
+    Public WithEvents Frmpsvparam As System.Windows.Forms.GroupBox
+    Public WithEvents cbocomponentlist As System.Windows.Forms.ComboBox
+    Public WithEvents cbovalidphases As System.Windows.Forms.ComboBox
+    Public WithEvents cboFlash As System.Windows.Forms.ComboBox
+    Public WithEvents lblcomponentlist As System.Windows.Forms.Label
+    Public WithEvents lblvalidphase As System.Windows.Forms.Label
+    Public WithEvents lblFlash As System.Windows.Forms.Label
+    Public WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Public WithEvents FrmMain As System.Windows.Forms.Panel
+    Public WithEvents cmdinitial As System.Windows.Forms.Button
+	Public WithEvents cmdhelp As System.Windows.Forms.Button
+    Public WithEvents tabOrifice As System.Windows.Forms.TabControl
+    Public WithEvents _tabOrifice_TabPage1 As System.Windows.Forms.TabPage
+    Public WithEvents FrmStag As System.Windows.Forms.GroupBox
+    Public WithEvents lblStagCalc As System.Windows.Forms.Label
+    Public WithEvents LblInStagP As System.Windows.Forms.Label
+#End Region
+
+    Public Overrides Property ControlContext() As Object
+        Get
+            Return MyBase.ControlContext
+        End Get
+        Set(ByVal Value As Object)
+            MyBase.ControlContext = Value
+            ' Raised after the base setter so handlers see the new context; it fires on every
+            ' assignment, even when the same object is set again.
+            RaiseEvent ControlContextChange()
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Always returns Nothing.
+    ''' </summary>
+    Public ReadOnly Property ATVBPrintStyle() As Object
+        Get
+            Return Nothing
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Wired to SelectedIndexChanged despite the name, so it also runs when the selection is
+    ''' changed in code.
+    ''' </summary>
+    Private Sub cbocomponentlist_Click() Handles cbocomponentlist.SelectedIndexChanged
+        ' ControlContext is typed Object, so this member call is late-bound and only resolved at
+        ' run time.
+        ControlContext.ComponentList.Value(cbocomponentlist.Text)
+    End Sub
+
+    Private Sub cbodorfuom_Click() Handles cbodorfuom.SelectedIndexChanged
+        ' Units must be set before the value is read back below; reversed, the box would show the
+        ' diameter in the previous units.
+        ControlContext.diam_orf.Units = cbodorfuom.Text
+        ' The value is re-read in "CurrentUnits" so the text box shows the stored diameter
+        ' converted into the newly chosen units.
+        txtdorf.Text = DynamicsShared.VBUtils_class.FormatAsString(ControlContext.diam_orf.Value("CurrentUnits"), Utils.numform)
+    End Sub
+End Class

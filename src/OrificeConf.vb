@@ -1,0 +1,61 @@
+<Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+<System.Runtime.InteropServices.ProgId("FenneVo38_0.OrificeConf")>
+Partial Public Class OrificeConf
+    Inherits DynamicsShared.UserControlBase
+
+    'UserControl1 overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        ' The Finally makes the base Dispose run even if disposing the container throws, so the
+        ' control's own window handle is still released.
+        Try
+            ' When disposing is False the call comes from the finalizer, so other managed objects
+            ' must not be touched and only the base cleanup runs.
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+#Region " Class Constructor/Destructors"
+    ''' <summary>
+    ''' The WithEvents control fields stay Nothing until InitializeComponent creates them, so no
+    ''' control may be touched before that call.
+    ''' </summary>
+    Public Sub New()
+
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        'Add any initialization after the InitializeComponent() call
+
+
+    End Sub
+
+#End Region
+
+#Region " Member variables"
+    Public Event ControlContextChange As ControlContextChangeEventHandler
+    Private m_controlcontext As Object
+    Private blSized As Boolean
+    Private single_phase As Boolean
+    Private init As Boolean
+#End Region
+
+#Region " Method/Function Definitions"
+
+    ''' <summary>
+    ''' Dim at class level declares a Private field; it stays Nothing until assigned, so using it
+    ''' before then throws NullReferenceException.
+    ''' </summary>
+    Dim Utils As DynamicsShared.VBUtils_class
+#End Region
+
+End Class
