@@ -476,7 +476,7 @@
         End If
 
         lblrunstat.ForeColor = Color.Black
-        lblrunstat.Text = "Intialization run succeeded"
+        lblrunstat.Text = "Initialization run succeeded"
 
         ' Refreshes the form so it shows the values the runs produced.
         Update_values()
@@ -490,11 +490,11 @@ cmdinitial_Click_Error:
         End If
     End Sub
 
-    Private Sub FrmMain_DblClick()
+    Private Sub FrmMain_DblClick() Handles FrmMain.DoubleClick
         Init_Form()
     End Sub
 
-    Private Sub lblrunstat_Click()
+    Private Sub lblrunstat_Click() Handles lblrunstat.Click
         'Update the ActiveX control values with the ones entered in UI and refresh the user control UI
         Update_values()
     End Sub

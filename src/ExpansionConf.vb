@@ -369,17 +369,17 @@ Option Explicit On
             GoTo note1
         End If
 
-        ' Val compares the numbers as shown, each in its own box's unit. It stops at the first
-        ' non-numeric character and gives 0 for empty text. Expansion needs inlet <= outlet and
-        ' contraction needs outlet <= inlet. Equal diameters pass either check.
+        ' The stored diameters are compared, both in base units, whatever unit each box shows.
+        ' Expansion needs inlet <= outlet and contraction needs outlet <= inlet. Equal diameters
+        ' pass either check.
         If cbofitmode.Text = "Expansion" Then
-            If Val(txtdiamin.Text) > Val(txtdiamout.Text) Then
+            If ControlContext.diam_in.Value > ControlContext.diam_out.Value Then
                 lblrunstat.Text = "Wrong diameter specification"
                 lblrunstat.ForeColor = System.Drawing.Color.Red
                 GoTo note1
             End If
         ElseIf cbofitmode.Text = "Contraction" Then
-            If Val(txtdiamout.Text) > Val(txtdiamin.Text) Then
+            If ControlContext.diam_out.Value > ControlContext.diam_in.Value Then
                 lblrunstat.Text = "Wrong diameter specification"
                 lblrunstat.ForeColor = System.Drawing.Color.Red
                 GoTo note1
@@ -424,7 +424,7 @@ errhandler:
         End If
 
     End Sub
-    Private Sub lblrunstat_Click() 'refresh the page
+    Private Sub lblrunstat_Click() Handles lblrunstat.Click 'refresh the page
 
         Call Update_values()
     End Sub

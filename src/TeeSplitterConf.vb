@@ -435,7 +435,7 @@ Public Class TeeSplitterConf
             Exit Sub
         Else
             lblrunstat.ForeColor = System.Drawing.Color.Black
-            lblrunstat.Text = "Intialization run succeeded"
+            lblrunstat.Text = "Initialization run succeeded"
         End If
         ' Reloads the panel so it shows the values left by the runs.
         Update_values()
@@ -576,11 +576,11 @@ vbhandler:
 
     End Sub
 
-    Private Sub FrmMain_DblClick()
+    Private Sub FrmMain_DblClick() Handles FrmMain.DoubleClick
         Init_Form()
     End Sub
 
-    Private Sub lblrunstat_Click()
+    Private Sub lblrunstat_Click() Handles lblrunstat.Click
         Update_values()
     End Sub
 

@@ -67,4 +67,9 @@ Public Module Host
     Public Function Clicking(ByVal button As String) As Action(Of Form)
         Return Sub(dialog) dialog.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = button).PerformClick()
     End Function
+    ''' <summary>Raises a control's event as its user would, by its protected On method (such as "OnDoubleClick").</summary>
+    Public Sub Raise(ByVal control As Control, ByVal onMethod As String)
+        control.GetType().GetMethod(onMethod, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
+        Application.DoEvents()
+    End Sub
 End Module
