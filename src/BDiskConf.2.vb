@@ -147,6 +147,10 @@ Partial Public Class BDiskConf
     OpenHelp()
   End Sub
 
+  Private Sub cmdinitial_Click() Handles cmdinitial.Click
+    InitializeBlock(ControlContext, cbovalidphases, lblrunstat, Utils, AddressOf Update_values)
+  End Sub
+
   Protected Overrides ReadOnly Property HelpID() As Integer
     Get
       Dim lHelpID As Integer

@@ -11,7 +11,7 @@ Partial Public Class BDiskConf
 
 
     Private Sub chkInStagP_Click() Handles ChkInStagP.CheckedChanged
-        ' Model values and control states are changed only after init is set.
+        ' While init is set the stored value wins over the checkbox; then the checkbox is stored.
         If (init) Then
 
             If ControlContext.InletStagPressure.Value.Equals("Yes") Then
@@ -19,16 +19,16 @@ Partial Public Class BDiskConf
             Else
                 ChkInStagP.Checked = False
             End If
-            If ChkInStagP.Checked Then
-                ControlContext.InletStagPressure.Value = "Yes"
-                Utils.GrayOut(cbostagcalc, True)
-            Else
-                ControlContext.InletStagPressure.Value = "No"
-                Utils.GrayOut(cbostagcalc, False)
-
-            End If
+        End If
+        If ChkInStagP.Checked Then
+            ControlContext.InletStagPressure.Value = "Yes"
+            Utils.GrayOut(cbostagcalc, True)
+        Else
+            ControlContext.InletStagPressure.Value = "No"
+            Utils.GrayOut(cbostagcalc, False)
 
         End If
+
     End Sub
 
 
@@ -40,44 +40,44 @@ Partial Public Class BDiskConf
             Else
                 chkKv.Checked = False
             End If
-            If chkKv.Checked Then
-                ControlContext.ViscCorr.Value = "Yes"
-            Else
-                ControlContext.ViscCorr.Value = "No"
-            End If
-
-            frmviscosity.Enabled = chkKv.Checked
-            ' The vapour frame always follows the liquid frame, so one switch governs both.
-            frmVapVisc.Enabled = frmviscosity.Enabled
-
-
-            ' The liquid viscosity box is offered only while viscosity correction is on and the
-            ' phase text is not "Vapor-Only"; an empty phase text leaves it available.
-            chkLiqVisc.Enabled = (frmviscosity.Enabled And ((Not (cbovalidphases.Text.Equals("Vapor-Only")) Or cbovalidphases.Text.Equals(""))))
-            ' Setting Checked to a new value raises chkliqVisc_Click, which enables the A/B boxes
-            ' from the checkbox alone. The enabling below must run after this so the frame state
-            ' is applied last.
-            If ControlContext.propuser_Liqvisc.Value.Equals("Yes") Then
-                chkLiqVisc.Checked = True
-            Else
-                chkLiqVisc.Checked = False
-            End If
-            ' Mirrors the liquid rule: the vapour box is withheld only for "Liquid-Only".
-            chkVapVisc.Enabled = (frmviscosity.Enabled And ((Not (cbovalidphases.Text.Equals("Liquid-Only")) Or cbovalidphases.Text.Equals(""))))
-            If ControlContext.propuser_Vapvisc.Value.Equals("Yes") Then
-                chkVapVisc.Checked = True
-            Else
-                chkVapVisc.Checked = False
-            End If
-            ' The coefficient boxes need both the correction frame and the user flag. A stored
-            ' "Yes" flag does not enable them while correction is off.
-            txtVisA.Enabled = (frmviscosity.Enabled And chkLiqVisc.Checked)
-            txtVisB.Enabled = txtVisA.Enabled
-            lblA.Enabled = txtVisA.Enabled
-            lblB.Enabled = txtVisA.Enabled
-            txtVapVisc.Enabled = (frmviscosity.Enabled And chkVapVisc.Checked)
-            lblVapVisc.Enabled = txtVapVisc.Enabled
         End If
+        If chkKv.Checked Then
+            ControlContext.ViscCorr.Value = "Yes"
+        Else
+            ControlContext.ViscCorr.Value = "No"
+        End If
+
+        frmviscosity.Enabled = chkKv.Checked
+        ' The vapour frame always follows the liquid frame, so one switch governs both.
+        frmVapVisc.Enabled = frmviscosity.Enabled
+
+
+        ' The liquid viscosity box is offered only while viscosity correction is on and the
+        ' phase text is not "Vapor-Only"; an empty phase text leaves it available.
+        chkLiqVisc.Enabled = (frmviscosity.Enabled And ((Not (cbovalidphases.Text.Equals("Vapor-Only")) Or cbovalidphases.Text.Equals(""))))
+        ' Setting Checked to a new value raises chkliqVisc_Click, which enables the A/B boxes
+        ' from the checkbox alone. The enabling below must run after this so the frame state
+        ' is applied last.
+        If ControlContext.propuser_Liqvisc.Value.Equals("Yes") Then
+            chkLiqVisc.Checked = True
+        Else
+            chkLiqVisc.Checked = False
+        End If
+        ' Mirrors the liquid rule: the vapour box is withheld only for "Liquid-Only".
+        chkVapVisc.Enabled = (frmviscosity.Enabled And ((Not (cbovalidphases.Text.Equals("Liquid-Only")) Or cbovalidphases.Text.Equals(""))))
+        If ControlContext.propuser_Vapvisc.Value.Equals("Yes") Then
+            chkVapVisc.Checked = True
+        Else
+            chkVapVisc.Checked = False
+        End If
+        ' The coefficient boxes need both the correction frame and the user flag. A stored
+        ' "Yes" flag does not enable them while correction is off.
+        txtVisA.Enabled = (frmviscosity.Enabled And chkLiqVisc.Checked)
+        txtVisB.Enabled = txtVisA.Enabled
+        lblA.Enabled = txtVisA.Enabled
+        lblB.Enabled = txtVisA.Enabled
+        txtVapVisc.Enabled = (frmviscosity.Enabled And chkVapVisc.Checked)
+        lblVapVisc.Enabled = txtVapVisc.Enabled
 
     End Sub
 

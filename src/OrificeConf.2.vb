@@ -2,6 +2,7 @@ Partial Class OrificeConf
     Inherits DynamicsShared.UserControlBase
 
 #Region "Event Handler"
+    Public Delegate Sub ControlContextChangeEventHandler()
 #End Region
 
 #Region "Control declarations"
@@ -83,7 +84,7 @@ Partial Class OrificeConf
     Private Sub cbocomponentlist_Click() Handles cbocomponentlist.SelectedIndexChanged
         ' ControlContext is typed Object, so this member call is late-bound and only resolved at
         ' run time.
-        ControlContext.ComponentList.Value(cbocomponentlist.Text)
+        ControlContext.ComponentList.Value = cbocomponentlist.Text
     End Sub
 
     Private Sub cbodorfuom_Click() Handles cbodorfuom.SelectedIndexChanged
@@ -93,5 +94,84 @@ Partial Class OrificeConf
         ' The value is re-read in "CurrentUnits" so the text box shows the stored diameter
         ' converted into the newly chosen units.
         txtdorf.Text = DynamicsShared.VBUtils_class.FormatAsString(ControlContext.diam_orf.Value("CurrentUnits"), Utils.numform)
+    End Sub
+
+    Private Sub cbodiamuom_Click() Handles cbodiamuom.SelectedIndexChanged
+        ControlContext.d0.Units = cbodiamuom.Text
+        txtdiam.Text = DynamicsShared.VBUtils_class.FormatAsString(ControlContext.d0.Value("CurrentUnits"), Utils.numform)
+    End Sub
+
+    Private Sub cboFlash_Click() Handles cboFlash.SelectedIndexChanged
+        ControlContext.flash_calc.Value = cboFlash.Text
+    End Sub
+
+    Private Sub cbostagcalc_Click() Handles cbostagcalc.SelectedIndexChanged
+        ControlContext.stagcalc.Value = cbostagcalc.Text
+    End Sub
+
+    Private Sub cboflwmeth_Click() Handles cboflwmeth.SelectedIndexChanged
+        ControlContext.flow_calc.Value = cboflwmeth.Text
+        ' The Kv field only applies to the Diener method.
+        txtkv.Visible = cboflwmeth.Text.Equals("Diener")
+        lblkv.Visible = txtkv.Visible
+    End Sub
+
+    ''' <summary>
+    ''' Writes the phase choice to the model, then rebuilds the flow-method list so it only offers
+    ''' the methods that fit that phase, and shows Cd for one phase or both coefficients for two.
+    ''' </summary>
+    Private Sub cbovalidphases_Click() Handles cbovalidphases.SelectedIndexChanged
+        ControlContext.ValidPhases.Value = cbovalidphases.Text
+        Select Case cbovalidphases.Text
+            Case "Liquid-Only"
+                single_phase = True
+                cboflwmeth.Items.Clear()
+                cboflwmeth.Items.Add("Incompressible Fluid")
+                cboflwmeth.Text = "Incompressible Fluid"
+                ControlContext.flow_calc.Value = cboflwmeth.Text
+                lblalpha1.Text = "Discharge coefficient (Cd):"
+                txtalpha2.Visible = False
+                lblalpha2.Visible = False
+                txtalpha1.Text = DynamicsShared.VBUtils_class.FormatAsString(ControlContext.CD.Value, Utils.numform)
+            Case "Vapor-Only"
+                single_phase = True
+                cboflwmeth.Items.Clear()
+                cboflwmeth.Items.Add("Incompressible Fluid")
+                cboflwmeth.Items.Add("Schmidt-Westphal")
+                cboflwmeth.Items.Add("Compressible Fluid")
+                ' The stored method is kept if the vapour list offers it; otherwise Compressible
+                ' Fluid is chosen and stored.
+                Select Case ControlContext.flow_calc.Value
+                    Case "Incompressible Fluid", "Compressible Fluid", "Schmidt-Westphal"
+                        cboflwmeth.Text = ControlContext.flow_calc.Value
+                    Case Else
+                        cboflwmeth.Text = "Compressible Fluid"
+                        ControlContext.flow_calc.Value = cboflwmeth.Text
+                End Select
+                lblalpha1.Text = "Discharge coefficient (Cd):"
+                txtalpha2.Visible = False
+                lblalpha2.Visible = False
+                txtalpha1.Text = DynamicsShared.VBUtils_class.FormatAsString(ControlContext.CD.Value, Utils.numform)
+            Case Else
+                single_phase = False
+                Utils.InitCbo(cboflwmeth, ControlContext.flow_calc)
+                lblalpha1.Text = "Discharge coefficient (Liquid):"
+                txtalpha2.Visible = True
+                lblalpha2.Visible = True
+                txtalpha1.Text = DynamicsShared.VBUtils_class.FormatAsString(ControlContext.alpha_l.Value, Utils.numform)
+                txtalpha2.Text = DynamicsShared.VBUtils_class.FormatAsString(ControlContext.alpha_v.Value, Utils.numform)
+        End Select
+        ' The dependent fields follow the new phase and method.
+        cboflwmeth_Click()
+        chkInStagP_Click()
+        chkKv_Click()
+    End Sub
+
+    Private Sub cmdhelp_Click() Handles cmdhelp.Click
+        OpenHelp()
+    End Sub
+
+    Private Sub cmdinitial_Click() Handles cmdinitial.Click
+        InitializeBlock(ControlContext, cbovalidphases, lblrunstat, Utils, AddressOf Update_values)
     End Sub
 End Class

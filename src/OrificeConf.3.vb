@@ -81,7 +81,7 @@ Partial Public Class OrificeConf
 
 #Region " NumerBox Events "
 
-    Private Sub txtVisA_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtVisA_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtVisA.KeyPress
         Utils.Numbox_key(txtVisA, ControlContext.Resolve("viscA"), e, "CurrentUnits")
     End Sub
 
@@ -209,6 +209,24 @@ Partial Public Class OrificeConf
         Utils.InitCboUOM(cbodorfuom, ControlContext.diam_orf)
         Me.Update_values()
         init = False
+    End Sub
+
+    ''' <summary>
+    ''' Fills every control from the block, each diameter in the unit its combo shows, so the unit
+    ''' combos must be filled first.
+    ''' </summary>
+    Private Sub Update_values()
+        chkKv.Checked = (ControlContext.ViscCorr.Value = "Yes")
+        cbocomponentlist.Text = ControlContext.ComponentList.Value
+        cbovalidphases.Text = ControlContext.ValidPhases.Value
+        ' Run for the stored phase even when setting the text raised no event.
+        cbovalidphases_Click()
+        txtkv.Text = DynamicsShared.VBUtils_class.FormatAsString(ControlContext.Kv.Value, Utils.numform)
+        txtdiam.Text = DynamicsShared.VBUtils_class.FormatAsString(ControlContext.d0.Value(cbodiamuom.Text), Utils.numform)
+        txtdorf.Text = DynamicsShared.VBUtils_class.FormatAsString(ControlContext.diam_orf.Value(cbodorfuom.Text), Utils.numform)
+        txtVisA.Text = ControlContext.viscA.Value
+        txtVisB.Text = ControlContext.viscB.Value
+        txtVapVisc.Text = ControlContext.vapvisc.Value
     End Sub
 
 #End Region

@@ -32,6 +32,15 @@ Public Module Host
         Application.DoEvents()
     End Sub
 
+    ''' <summary>Brings the tab page that holds the control to the front, as a user does to see it.</summary>
+    Public Sub ShowPageOf(ByVal control As Control)
+        Do Until TypeOf control Is TabPage
+            control = control.Parent
+        Loop
+        CType(control.Parent, TabControl).SelectedTab = control
+        Application.DoEvents()
+    End Sub
+
     ''' <summary>Lets the panel's timers run until the condition holds, for two seconds at most.</summary>
     Public Sub WaitUntil(ByVal condition As Func(Of Boolean))
         Dim deadline As Date = Now.AddSeconds(2)

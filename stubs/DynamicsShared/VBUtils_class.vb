@@ -20,20 +20,20 @@ Public Class VBUtils_class
 
     ''' <summary>Lists the parameter's valid values and shows its value.</summary>
     Public Sub InitCbo(ByVal combo As ComboBox, ByVal parameter As Object)
-        combo.Items.Clear()
-        For Each choice In parameter.ValidValues
-            combo.Items.Add(choice)
-        Next
-        combo.Text = parameter.Value
+        FillCombo(combo, parameter.ValidValues, parameter.Value)
     End Sub
 
     ''' <summary>Lists the units of the variable's quantity and shows its current unit.</summary>
     Public Sub InitCboUOM(ByVal combo As ComboBox, ByVal variable As Object)
+        FillCombo(combo, variable.ValidUnits, variable.Units)
+    End Sub
+
+    Private Shared Sub FillCombo(ByVal combo As ComboBox, ByVal items As IEnumerable, ByVal text As String)
         combo.Items.Clear()
-        For Each unit In variable.ValidUnits
-            combo.Items.Add(unit)
+        For Each item In items
+            combo.Items.Add(item)
         Next
-        combo.Text = variable.Units
+        combo.Text = text
     End Sub
 
     ''' <summary>
