@@ -133,6 +133,59 @@ Partial Class PSVConf
 		If e.Cell.Column.Index > 0 Then Call DynamicsShared.VBUtils_class.EnterGridEditMode(UltraGrid_Grdusrtab)
 	End Sub
 
+	Protected Overrides Sub UserControl_Show()
+		If ControlContext Is Nothing Then Exit Sub
+		' Without a context path there is no block to show.
+		If ControlContext.GetPath = "" Then Exit Sub
+		Utils = New VBUtils_class
+		Utils.ControlContext = ControlContext
+		' The caption is set on the first show only; it names the block's type, PSV or PSV2.
+		If Not blSized Then
+			VBConstants.SetWindowText(Utils.GetOCXWhWnd(Me.Handle), ControlContext.TypeName & " Configure : " & ControlContext.name)
+			blSized = True
+		End If
+		warned = False
+		dontdoit = False
+		usrtabchar = False
+		Utils.numform = "#0.0######"
+		Init_Form()
+	End Sub
+
+	Private Sub Init_Form()
+		' Init stays True for the whole load, so the checkbox handlers take the stored values.
+		init = True
+		' The lists and unit combos are filled before Update_values, which shows each value in the
+		' unit its combo shows.
+		Utils.compset = ControlContext.ComponentList.Components
+		Utils.InitCbo(cbocomponentlist, ControlContext.ComponentList)
+		Utils.InitCbo(cbovalidphases, ControlContext.ValidPhases)
+		Utils.InitCbo(cboFlash, ControlContext.flash_calc)
+		Utils.InitCbo(cbovalchar, ControlContext.CHAR_EQN)
+		Utils.InitCbo(cbostagcalc, ControlContext.stagcalc)
+		Utils.InitCbo(cbovsprg, ControlContext.springtype)
+		Utils.InitCboUOM(cbodiamuom, ControlContext.d0)
+		Utils.InitCboUOM(cbodiaminuom, ControlContext.di)
+		Utils.InitCboUOM(cbodiamoutuom, ControlContext.d_o)
+		Utils.InitCboUOM(cbopres1uom, ControlContext.Pres1)
+		Utils.InitCboUOM(cbopres2uom, ControlContext.Pres2)
+		Utils.InitCboUOM(cbopres3uom, ControlContext.Pres3)
+		Utils.InitCboUOM(cbopres4uom, ControlContext.Pres4)
+		Utils.InitCboUOM(cbopos1uom, ControlContext.Pos1)
+		Utils.InitCboUOM(cbopos2uom, ControlContext.Pos2)
+		' Only a PSV2 has the primary lift pressure.
+		If ControlContext.TypeName = "PSV2" Then
+			Utils.InitCboUOM(cbopres5uom, ControlContext.Pres5)
+		Else
+			Utils.GrayOut(lblPres5, True)
+			Utils.GrayOut(txtpres5, True)
+			Utils.GrayOut(cbopres5uom, True)
+		End If
+		Call Update_values()
+		Call GraphChar_update()
+		Call DrawDots()
+		init = False
+	End Sub
+
 	Function UserShutdownControl() As Object
 		Utils.MyTab = Nothing
 		Utils.compset = Nothing

@@ -134,4 +134,54 @@ Partial Public Class PSVConf
     pres_check()
 
   End Sub
+
+  Private Sub pres3_mod()
+    ' Pres3, the reseating pressure, is the lowest: at most Pres1 and Pres4.
+    pres_limit(ControlContext.Pres3, txtpres3, cbopres3uom, Double.MinValue, Math.Min(ControlContext.Pres1.Value, ControlContext.Pres4.Value))
+  End Sub
+
+  Private Sub pres4_mod()
+    pres_limit(ControlContext.Pres4, txtpres4, cbopres4uom, ControlContext.Pres3.Value, ControlContext.Pres2.Value)
+  End Sub
+
+  Private Sub pres5_mod()
+    pres_limit(ControlContext.Pres5, txtpres5, cbopres5uom, ControlContext.Pres1.Value, ControlContext.Pres2.Value)
+  End Sub
+
+  ''' <summary>
+  ''' As pres2_mod does for Pres2: a stored pressure outside low..high is moved to the nearer bound,
+  ''' shown again in its box's unit and signalled by a beep; then the whole order is checked.
+  ''' </summary>
+  Private Sub pres_limit(ByVal pressure As Object, ByVal box As TextBox, ByVal unitCombo As ComboBox, ByVal low As Double, ByVal high As Double)
+    Dim stored As Double = pressure.Value
+    If stored < low Or stored > high Then
+      pressure.Value = Math.Min(Math.Max(stored, low), high)
+      box.Text = VBUtils_class.FormatAsString(pressure.Value(unitCombo.Text), Utils.numform)
+      Beep()
+    End If
+    pres_check()
+  End Sub
+
+  ''' <summary>
+  ''' Checks the order of the stored pressures that the hysteresis diagram rests on: Pres3 &lt;=
+  ''' Pres1 &lt;= Pres2, Pres3 &lt;= Pres4 &lt;= Pres2 and, for a PSV2, Pres1 &lt;= Pres5 &lt;= Pres2.
+  ''' The pairs out of order are named in lblrunstat, in red; that message is cleared when all hold.
+  ''' </summary>
+  Private Sub pres_check()
+    Dim order As New List(Of String()) From {({"Pres3", "Pres1"}), ({"Pres1", "Pres2"}), ({"Pres3", "Pres4"}), ({"Pres4", "Pres2"})}
+    If ControlContext.TypeName = "PSV2" Then
+      order.Add({"Pres1", "Pres5"})
+      order.Add({"Pres5", "Pres2"})
+    End If
+    Dim wrong As New List(Of String)
+    For Each pair In order
+      If ControlContext.Resolve(pair(0)).Value > ControlContext.Resolve(pair(1)).Value Then wrong.Add(pair(0) & " > " & pair(1))
+    Next
+    If wrong.Count > 0 Then
+      lblrunstat.ForeColor = Color.Red
+      lblrunstat.Text = "Pressures out of order: " & String.Join(", ", wrong)
+    ElseIf lblrunstat.Text.StartsWith("Pressures out of order") Then
+      lblrunstat.Text = ""
+    End If
+  End Sub
 End Class

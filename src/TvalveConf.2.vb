@@ -74,8 +74,7 @@ Partial Public Class TvalveConf
 
   Private Sub cboflwmeth_Click() Handles cboflwmeth.SelectedIndexChanged
     ControlContext.flow_calc.Value = cboflwmeth.Text
-    ' Only "Diener" shows the Kv field. Any method not listed here, such as "Compressible Fluid",
-    ' leaves its visibility as it was.
+    ' Only "Diener" shows the Kv field.
     Select Case cboflwmeth.Text
       Case "Leung-Grolmes"
         txtkv.Visible = False
@@ -101,7 +100,7 @@ Partial Public Class TvalveConf
         txtkv.Visible = False
         lblkv.Visible = False
 
-      Case "Incompressible Fluid"
+      Case "Incompressible Fluid", "Compressible Fluid"
         txtkv.Visible = False
         lblkv.Visible = False
 
@@ -204,6 +203,10 @@ Partial Public Class TvalveConf
 
   Private Sub cmdhelp_Click() Handles cmdhelp.Click
     OpenHelp()
+  End Sub
+
+  Private Sub cmdinitial_Click() Handles cmdinitial.Click
+    InitializeBlock(ControlContext, cbovalidphases, lblrunstat, Utils, AddressOf Update_values)
   End Sub
 
   Protected Overrides ReadOnly Property HelpID As Integer

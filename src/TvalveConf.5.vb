@@ -19,9 +19,9 @@ Partial Public Class TvalveConf
         Utils.Numbox_key(txttpos, ControlContext.Resolve("target_pos"), e, cbotposuom.Text)
     End Sub
     Private Sub txttpos_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txttpos.LostFocus
-        ' Validation runs only when the text differs from the stored value, so leaving the box
-        ' without an edit leaves the model alone.
-        If Val(txttpos.Text) <> ControlContext.target_pos.Value Then
+        ' Validation runs only when the text differs from the stored value in the box's unit, so
+        ' leaving the box without an edit leaves the model alone.
+        If Val(txttpos.Text) <> ControlContext.target_pos.Value(cbotposuom.Text) Then
             Utils.Numbox_CheckandSet(txttpos, ControlContext.Resolve("target_pos"), cbotposuom.Text)
         End If
     End Sub

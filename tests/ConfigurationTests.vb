@@ -84,6 +84,8 @@ Public Class ConfigurationTests
     <InlineData("TEE1", "FenneVo38_0.TeeSplitterConf", 90)>
     <InlineData("EX1", "FenneVo38_0.ExpansionConf", 563)>
     <InlineData("BD1", "FenneVo38_0.BDiskConf", 558)>
+    <InlineData("PSV1", "FenneVo38_0.PSVConf", 575)>
+    <InlineData("TV1", "FenneVo38_0.TvalveConf", 597)>
     Public Sub TheHelpButtonTellsThePanelsHelpTopic(blockName As String, progId As String, topic As Integer)
         Dim window As Form = Open(SampleWith(), blockName, progId)
         Dim panel As Object = window.Controls(0)

@@ -76,6 +76,23 @@ Public Module Host
     Public Function Clicking(ByVal button As String) As Action(Of Form)
         Return Sub(dialog) dialog.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = button).PerformClick()
     End Function
+    ''' <summary>An answer that types the file name into a file dialog and clicks its button (Save or Open).</summary>
+    Public Function Choosing(ByVal fileName As String, ByVal button As String) As Action(Of Form)
+        Return Sub(dialog)
+                   dialog.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = fileName
+                   Clicking(button)(dialog)
+               End Sub
+    End Function
+
+    ''' <summary>Types the text into a grid cell as a user does: into edit mode, the text, out of edit mode.</summary>
+    Public Sub EditCell(ByVal grid As DataGridView, ByVal row As Integer, ByVal column As Integer, ByVal text As String)
+        grid.CurrentCell = grid.Item(column, row)
+        grid.BeginEdit(True)
+        grid.EditingControl.Text = text
+        grid.EndEdit()
+        Application.DoEvents()
+    End Sub
+
     ''' <summary>Raises a control's event as its user would, by its protected On method (such as "OnDoubleClick").</summary>
     Public Sub Raise(ByVal control As Control, ByVal onMethod As String)
         control.GetType().GetMethod(onMethod, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {EventArgs.Empty})

@@ -5,6 +5,9 @@ Public Class HostTests
     <InlineData("EX1", "FenneVo38_0.ExpansionConf", "EX1.diam_out = 4 in", "txtdiamout", "cbodiamoutuom", "4.0", "in", "Expansion Configure : EX1")>
     <InlineData("TEE1", "FenneVo38_0.TeeSplitterConf", "TEE1.diam = 10 cm", "txtdiameter", "cbodiamuom", "10.0", "cm", "TeeSplitter Configure : TEE1")>
     <InlineData("DP1", "FenneVo38_0.DeltaPConf", "DP1.P_drop = 40 kPa", "txtpdrp", "cbopdrpuom", "40.0", "kPa", "DeltaP Configure : DP1")>
+    <InlineData("PSV1", "FenneVo38_0.PSVConf", "PSV1.Pres1 = 1000 kPa", "txtpres1", "cbopres1uom", "1000.0", "kPa", "PSV Configure : PSV1")>
+    <InlineData("PSV2", "FenneVo38_0.PSVConf", "PSV2.Pres5 = 150 psi", "txtpres5", "cbopres5uom", "150.0", "psi", "PSV2 Configure : PSV2")>
+    <InlineData("TV1", "FenneVo38_0.TvalveConf", "TV1.target_pos = 0.4 fraction", "txttpos", "cbotposuom", "0.4", "fraction", "TValve Configure : TV1")>
     <InlineData("BD1", "FenneVo38_0.GeneralRes", "BD1.In_F.p = 500 kPa", "lblPin", "cboPressure", "500.00", "kPa", "BurstingDisk Results : BD1")>
     Public Sub OpeningFillsTheFieldInItsComboUnitAndSetsTheCaption(blockName As String, progId As String, line As String, field As String, combo As String, text As String, unit As String, caption As String)
         Dim window As Form = Open(SampleWith(line), blockName, progId)

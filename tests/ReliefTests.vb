@@ -3,6 +3,8 @@ Public Class ReliefTests
     <Theory>
     <InlineData("BD1", "FenneVo38_0.BDiskConf")>
     <InlineData("OR1", "FenneVo38_0.OrificeConf")>
+    <InlineData("PSV1", "FenneVo38_0.PSVConf")>
+    <InlineData("TV1", "FenneVo38_0.TvalveConf")>
     Public Sub TheComponentListFlashAndStagnationPressureAreStored(blockName As String, progId As String)
         Dim window As Form = Open(SampleWith(blockName & ".ComponentList = Default | Default, Extended"), blockName, progId)
         Dim panel As Object = window.Controls(0)
@@ -23,6 +25,12 @@ Public Class ReliefTests
     <InlineData("OR1", "FenneVo38_0.OrificeConf", "Vapor-Only", "Incompressible Fluid, Schmidt-Westphal, Compressible Fluid", "Discharge coefficient (Cd):", "0.975", False)>
     <InlineData("BD1", "FenneVo38_0.BDiskConf", "Vapor-Liquid-Liquid", "Leung-Grolmes, Diener, Henry-Fauske Frozen, Ideal HEM (DIERS), Ideal HEM (Simpson), Schmidt-Westphal, Incompressible Fluid, Compressible Fluid", "Discharge coefficient (Liquid):", "0.65", True)>
     <InlineData("OR1", "FenneVo38_0.OrificeConf", "Vapor-Liquid-Liquid", "Leung-Grolmes, Diener, Henry-Fauske Frozen, Ideal HEM (DIERS), Ideal HEM (Simpson), Schmidt-Westphal, Incompressible Fluid, Compressible Fluid", "Discharge coefficient (Liquid):", "0.65", True)>
+    <InlineData("PSV1", "FenneVo38_0.PSVConf", "Liquid-Only", "Incompressible Fluid", "Discharge coefficient (Cd):", "0.975", False)>
+    <InlineData("PSV1", "FenneVo38_0.PSVConf", "Vapor-Only", "Incompressible Fluid, Schmidt-Westphal, Compressible Fluid", "Discharge coefficient (Cd):", "0.975", False)>
+    <InlineData("PSV1", "FenneVo38_0.PSVConf", "Vapor-Liquid-Liquid", "Leung-Grolmes, Diener, Henry-Fauske Frozen, Ideal HEM (DIERS), Ideal HEM (Simpson), Schmidt-Westphal, Incompressible Fluid, Compressible Fluid", "Discharge coefficient (Liquid):", "0.65", True)>
+    <InlineData("TV1", "FenneVo38_0.TvalveConf", "Liquid-Only", "Incompressible Fluid", "Discharge coefficient (Cd):", "0.975", False)>
+    <InlineData("TV1", "FenneVo38_0.TvalveConf", "Vapor-Only", "Incompressible Fluid, Schmidt-Westphal, Compressible Fluid", "Discharge coefficient (Cd):", "0.975", False)>
+    <InlineData("TV1", "FenneVo38_0.TvalveConf", "Vapor-Liquid-Liquid", "Leung-Grolmes, Diener, Henry-Fauske Frozen, Ideal HEM (DIERS), Ideal HEM (Simpson), Schmidt-Westphal, Incompressible Fluid, Compressible Fluid", "Discharge coefficient (Liquid):", "0.65", True)>
     Public Sub ThePhasesChooseTheFlowMethodsAndCoefficients(blockName As String, progId As String, phases As String, methods As String, coefficient As String, coefficientText As String, vapourCoefficientShown As Boolean)
         Dim window As Form = Open(SampleWith(), blockName, progId)
         Dim panel As Object = window.Controls(0)
@@ -40,6 +48,8 @@ Public Class ReliefTests
     <Theory>
     <InlineData("BD1", "FenneVo38_0.BDiskConf")>
     <InlineData("OR1", "FenneVo38_0.OrificeConf")>
+    <InlineData("PSV1", "FenneVo38_0.PSVConf")>
+    <InlineData("TV1", "FenneVo38_0.TvalveConf")>
     Public Sub OnlyTheDienerMethodTakesKv(blockName As String, progId As String)
         Dim window As Form = Open(SampleWith(), blockName, progId)
         Dim panel As Object = window.Controls(0)
@@ -70,6 +80,8 @@ Public Class ReliefTests
     <Theory>
     <InlineData("BD1", "FenneVo38_0.BDiskConf")>
     <InlineData("OR1", "FenneVo38_0.OrificeConf")>
+    <InlineData("PSV1", "FenneVo38_0.PSVConf")>
+    <InlineData("TV1", "FenneVo38_0.TvalveConf")>
     Public Sub TheViscosityCorrectionOpensItsBoxes(blockName As String, progId As String)
         Dim window As Form = Open(SampleWith(), blockName, progId)
         Dim panel As Object = window.Controls(0)
@@ -99,6 +111,8 @@ Public Class ReliefTests
     <Theory>
     <InlineData("BD1", "FenneVo38_0.BDiskConf", "Vapor-Liquid", "pflash2")>
     <InlineData("OR1", "FenneVo38_0.OrificeConf", "Vapor-Liquid-Liquid", "pflash3")>
+    <InlineData("PSV1", "FenneVo38_0.PSVConf", "Vapor-Liquid-Liquid", "pflash3")>
+    <InlineData("TV1", "FenneVo38_0.TvalveConf", "Vapor-Liquid", "pflash2")>
     Public Sub InitializePrimesTheBlocksOwnFlashesAndRunsTwice(blockName As String, progId As String, phases As String, flash As String)
         Dim flashLines = {"T = 0 K", "vf = 0", "x(WATER) = 0", "y(METHANOL) = 0"}.SelectMany(Function(line) {blockName & ".pflash3(1)." & line, blockName & ".pflash3o(1)." & line})
         Dim window As Form = Open(SampleWith(flashLines.Append(blockName & ".ValidPhases = " & phases & " | Vapor-Liquid, Vapor-Liquid-Liquid").ToArray()), blockName, progId)

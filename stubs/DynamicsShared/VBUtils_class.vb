@@ -1,4 +1,5 @@
 ' Stand-in for the maker's shared library: see UserControlBase.vb.
+Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
 ''' The helpers a panel keeps in its Utils field: number and integer boxes bound to the block's
@@ -65,7 +66,7 @@ Public Class VBUtils_class
     End Sub
 
     ''' <summary>As Numbox_CheckandSet for a grid cell, taking only numbers from low to high.</summary>
-    Public Sub Numbox_CheckandSet_lim(ByVal cell As Object, ByVal variable As Object, ByVal units As String, ByVal low As Double, ByVal high As Double, ByVal saveChanges As Boolean)
+    Public Sub Numbox_CheckandSet_lim(ByVal cell As UltraGridCell, ByVal variable As Object, ByVal units As String, ByVal low As Double, ByVal high As Double, ByVal saveChanges As Boolean)
         Dim text As String = CStr(cell.Value)
         Dim isValid As Boolean = IsNumeric(text) AndAlso CDbl(text) >= low AndAlso CDbl(text) <= high
         If saveChanges And isValid Then variable.Value(units) = CDbl(text)
@@ -105,6 +106,36 @@ Public Class VBUtils_class
             target.y(component).Value = source.y(component).Value
             If bothThreePhase Then target.x2(component).Value = source.x2(component).Value
         Next
+    End Sub
+
+    ''' <summary>Keys on a grid cell: Enter commits the edit and moves down a row, Escape drops the edit.</summary>
+    Public Shared Sub UltraGrid_KeyDown(ByVal cell As UltraGridCell, ByVal grid As UltraGrid, ByVal e As KeyEventArgs, ByRef saveChange As Boolean)
+        Select Case e.KeyCode
+            Case Keys.Enter
+                saveChange = True
+                grid.EndEdit()
+                If cell.Row.Index + 1 < grid.Rows.Count Then grid.CurrentCell = grid.Item(cell.Column.Index, cell.Row.Index + 1)
+                e.Handled = True
+            Case Keys.Escape
+                saveChange = False
+                grid.CancelEdit()
+                grid.EndEdit()
+                e.Handled = True
+        End Select
+    End Sub
+
+    ''' <summary>Lays a grid out so that users cannot add, delete or sort its rows.</summary>
+    Public Shared Sub Set_Grid_Layout(ByVal layout As UltraGridLayout)
+        layout.Grid.AllowUserToAddRows = False
+        layout.Grid.AllowUserToDeleteRows = False
+        For Each column As DataGridViewColumn In layout.Grid.Columns
+            column.SortMode = DataGridViewColumnSortMode.NotSortable
+        Next
+    End Sub
+
+    ''' <summary>Starts editing the grid's active cell.</summary>
+    Public Shared Sub EnterGridEditMode(ByVal grid As UltraGrid)
+        grid.BeginEdit(True)
     End Sub
 
     Public Shared Function FormatAsString(ByVal value As Object, ByVal format As String) As String
