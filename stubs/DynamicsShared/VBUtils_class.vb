@@ -108,14 +108,15 @@ Public Class VBUtils_class
         Next
     End Sub
 
-    ''' <summary>Keys on a grid cell: Enter commits the edit and moves down a row, Escape drops the edit.</summary>
+    ''' <summary>
+    ''' Keys on a grid cell: Enter commits the edit (the grid itself then moves down a row), Escape
+    ''' drops the edit.
+    ''' </summary>
     Public Shared Sub UltraGrid_KeyDown(ByVal cell As UltraGridCell, ByVal grid As UltraGrid, ByVal e As KeyEventArgs, ByRef saveChange As Boolean)
         Select Case e.KeyCode
             Case Keys.Enter
                 saveChange = True
                 grid.EndEdit()
-                If cell.Row.Index + 1 < grid.Rows.Count Then grid.CurrentCell = grid.Item(cell.Column.Index, cell.Row.Index + 1)
-                e.Handled = True
             Case Keys.Escape
                 saveChange = False
                 grid.CancelEdit()
