@@ -26,14 +26,22 @@ Public Module UnitTable
         Return Units.Where(Function(u) u.Quantity = quantity).Select(Function(u) u.Unit).ToList()
     End Function
 
-    ''' <summary>Converts a value in the given unit of the quantity to its base unit; any other unit leaves it as it is.</summary>
+    ''' <summary>
+    ''' Converts a value in the given unit of the quantity to its base unit and back; any other unit
+    ''' leaves it as it is.
+    ''' </summary>
     Public Function ToBase(ByVal value As Double, ByVal unit As String, ByVal quantity As String) As Double
-        Dim entry = Units.FirstOrDefault(Function(u) u.Unit = unit AndAlso u.Quantity = quantity)
-        Return If(entry.Unit Is Nothing, value, value * entry.Factor + entry.Offset)
+        Dim entry = Conversion(unit, quantity)
+        Return value * entry.Factor + entry.Offset
     End Function
 
     Public Function FromBase(ByVal value As Double, ByVal unit As String, ByVal quantity As String) As Double
+        Dim entry = Conversion(unit, quantity)
+        Return (value - entry.Offset) / entry.Factor
+    End Function
+
+    Private Function Conversion(ByVal unit As String, ByVal quantity As String) As (Factor As Double, Offset As Double)
         Dim entry = Units.FirstOrDefault(Function(u) u.Unit = unit AndAlso u.Quantity = quantity)
-        Return If(entry.Unit Is Nothing, value, (value - entry.Offset) / entry.Factor)
+        Return If(entry.Unit Is Nothing, (1.0, 0.0), (entry.Factor, entry.Offset))
     End Function
 End Module
