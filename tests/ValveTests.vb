@@ -104,6 +104,19 @@ Public Class ValveTests
     <Theory>
     <InlineData("PSV1", "FenneVo38_0.PSVConf")>
     <InlineData("TV1", "FenneVo38_0.TvalveConf")>
+    Public Sub TheUnitRowAndTheNumberColumnCannotBeEditedFromTheFirstConfigure(blockName As String, progId As String)
+        Dim window As Form = OpenUserTable(blockName, progId)
+        Dim grid As UltraGrid = GridOf(window.Controls(0))
+        For Each cell As DataGridViewCell In {grid.Item(1, 0), grid.Item(2, 0), grid.Item(0, 2)}
+            grid.CurrentCell = cell
+            Assert.False(grid.BeginEdit(True))
+        Next
+        window.Close()
+    End Sub
+
+    <Theory>
+    <InlineData("PSV1", "FenneVo38_0.PSVConf")>
+    <InlineData("TV1", "FenneVo38_0.TvalveConf")>
     Public Sub ATableThatFallsIsRefusedAndTheGridShownAgain(blockName As String, progId As String)
         Dim window As Form = OpenUserTable(blockName, progId, blockName & ".Val.npts = 4", blockName & ".Val.posx(3) = 40 %",
                                            blockName & ".Val.cval(3) = 50 %", blockName & ".Val.posx(4) = 100 %", blockName & ".Val.cval(4) = 100 %")

@@ -62,12 +62,17 @@ Namespace Win.UltraWinGrid
             DisplayLayout = New UltraGridLayout(Me)
         End Sub
 
-        ''' <summary>Binding a data source lays the grid out anew, raising InitializeLayout.</summary>
+        ''' <summary>
+        ''' Binding a data source lays the grid out anew, raising InitializeLayout. The grid's window is
+        ''' made first, as Mono's DataGridView makes its rows and columns again when it makes its window,
+        ''' which would lose the read-only cells and looks set after binding.
+        ''' </summary>
         Public Shadows Property DataSource As Object
             Get
                 Return MyBase.DataSource
             End Get
             Set(ByVal value As Object)
+                If Not IsHandleCreated Then CreateHandle()
                 MyBase.DataSource = value
                 If value IsNot Nothing Then RaiseEvent InitializeLayout(Me, New InitializeLayoutEventArgs(DisplayLayout))
             End Set
