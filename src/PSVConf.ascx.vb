@@ -50,9 +50,9 @@ Partial Public Class PSVConf
 
   Private Sub txtpres1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtpres1.KeyPress
     Utils.Numbox_key(txtpres1, ControlContext.Resolve("Pres1"), e, cbopres1uom.Text)
-    ' The mod routine also runs on every keypress, not only on LostFocus, so it must stay
-    ' repeatable and quick.
-    pres1_mod()
+    ' The mod routine runs once the box is committed, by Enter (which Numbox_key stores) or on
+    ' LostFocus, so that it never rewrites a box while it is typed in.
+    If e.KeyChar = vbCr Then pres1_mod()
   End Sub
 
   Private Sub txtpres1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtpres1.LostFocus
@@ -62,7 +62,7 @@ Partial Public Class PSVConf
 
   Private Sub txtpres2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtpres2.KeyPress
     Utils.Numbox_key(txtpres2, ControlContext.Resolve("Pres2"), e, cbopres2uom.Text)
-    pres2_mod()
+    If e.KeyChar = vbCr Then pres2_mod()
   End Sub
 
   Private Sub txtpres2_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtpres2.LostFocus
@@ -72,7 +72,7 @@ Partial Public Class PSVConf
 
   Private Sub txtpres3_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtpres3.KeyPress
     Utils.Numbox_key(txtpres3, ControlContext.Resolve("Pres3"), e, cbopres3uom.Text)
-    pres3_mod()
+    If e.KeyChar = vbCr Then pres3_mod()
   End Sub
 
   Private Sub txtpres3_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtpres3.LostFocus
@@ -82,7 +82,7 @@ Partial Public Class PSVConf
 
   Private Sub txtpres4_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtpres4.KeyPress
     Utils.Numbox_key(txtpres4, ControlContext.Resolve("Pres4"), e, cbopres4uom.Text)
-    pres4_mod()
+    If e.KeyChar = vbCr Then pres4_mod()
   End Sub
 
   Private Sub txtpres4_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtpres4.LostFocus
@@ -92,7 +92,7 @@ Partial Public Class PSVConf
 
   Private Sub txtpres5_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtpres5.KeyPress
     Utils.Numbox_key(txtpres5, ControlContext.Resolve("Pres5"), e, cbopres5uom.Text)
-    pres5_mod()
+    If e.KeyChar = vbCr Then pres5_mod()
   End Sub
 
   Private Sub txtpres5_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtpres5.LostFocus

@@ -17,6 +17,18 @@ Public Class HysteresisTests
     End Sub
 
     <Fact>
+    Public Sub APressureTypedWhileItsStoredValueIsBelowItsBoundIsStoredAsTyped()
+        Dim window As Form = Open(SampleWith(), "PSV1", "FenneVo38_0.PSVConf")
+        Dim panel As PSVConf = window.Controls(0)
+        TypeInto(panel.txtpres1, "12" & vbCr)
+        panel.cbopres2uom.Text = "kPa"
+        TypeInto(panel.txtpres2, "1300" & vbCr)
+        Assert.Equal("1300.0", panel.txtpres2.Text)
+        Assert.Equal(13.0, CDbl(panel.ControlContext.Pres2.Value), 9)
+        window.Close()
+    End Sub
+
+    <Fact>
     Public Sub PressuresOutOfOrderAreToldInRedUntilTheOrderHolds()
         Dim window As Form = Open(SampleWith(), "PSV2", "FenneVo38_0.PSVConf")
         Dim panel As PSVConf = window.Controls(0)
