@@ -295,7 +295,7 @@
             ' Each case picks the source block's flash object and sets T3Phase to whether that
             ' source is three-phase; a type with no case leaves pdflash as Nothing.
             Select Case LCase(entry.TypeName)
-                Case "rcstr", "materialstream", "rcstr2", "rcstr3", "polymerstream"
+                Case "rcstr", "materialstream", "deltap", "rcstr2", "rcstr3", "polymerstream"
                     If entry.ValidPhases.Value = "Vapor-Liquid" Then
                         pdflash = entry.pflash2(1)
                         T3Phase = False
@@ -337,12 +337,13 @@
                         End If
                     End If
 
-                ' Only dynamic mode sets pdflash here; in other modes pdflash stays Nothing.
                 Case "flash3"
                     If entry.mode.Value = "Dynamic" Then
                         pdflash = entry.pflash3_dyn(1)
-                        T3Phase = True
+                    Else
+                        pdflash = entry.pflash3_instant(1)
                     End If
+                    T3Phase = True
 
                 Case "radfrac"
 

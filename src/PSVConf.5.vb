@@ -81,7 +81,7 @@ Partial Public Class PSVConf
 
         Dim i As Integer = 0
         If cbovalchar.Text <> "UsrTab" Then
-            For i = 0 To nint
+            For i = 0 To nint - 1
                 ' Percent to pixels: x = orgx + pct*charw/100, so 50% gives 40+125=165. In y, 0%
                 ' sits at 290 (the bottom) and 100% at 40, because screen y grows downward.
                 xyorigin.X = orgx + (i * 100) / nint * charw / 100

@@ -13,12 +13,13 @@ Public Class TeeSplitterConf
     Private Utils As VBUtils_class
 
     ''' <summary>
-    ''' Every Get also refreshes oApp, oSim and oFlow from the current context. Update_values reads
+    ''' Every Get with a context also refreshes oApp, oSim and oFlow from it. Update_values reads
     ''' oFlow only after ControlContext has been read, so oFlow matches the current context.
     ''' </summary>
     Public Overrides Property ControlContext() As Object
         Get
             ControlContext = MyBase.ControlContext
+            If ControlContext Is Nothing Then Exit Property
             'Store a local reference to the DYNSYS Application obj.
             oApp = ControlContext.Application
             oSim = oApp.Simulation
@@ -232,7 +233,7 @@ Public Class TeeSplitterConf
             ' phase setting. single_phase is set True for each pflash3 source and False for each
             ' pflash2 source, and it goes to Init_Flash as its last argument.
             Select Case LCase(oblk.TypeName)
-                Case "rcstr", "materialstream", "rcstr2", "rcstr3", "polymerstream"
+                Case "rcstr", "materialstream", "deltap", "rcstr2", "rcstr3", "polymerstream"
                     ''prod has to be necc in one block only since feed is a pset block of PSV or instream block
                     If (oblk.ValidPhases.Value = "Vapor-Liquid") Then
                         Initflash2 = oblk.pflash2(1)
@@ -277,12 +278,13 @@ Public Class TeeSplitterConf
                         End If
                     End If
 
-                ' A flash3 block that is not in Dynamic mode leaves Initflash2 unset.
                 Case "flash3"
                     If (oblk.mode.Value = "Dynamic") Then
                         Initflash2 = oblk.pflash3_dyn(1)
-                        single_phase = True
+                    Else
+                        Initflash2 = oblk.pflash3_instant(1)
                     End If
+                    single_phase = True
                 Case "radfrac"
                     ' With a condenser present, stage 2 is used as the source; without one, stage
                     ' 1.

@@ -179,7 +179,7 @@ Partial Public Class TvalveConf
         i = 0
         If cbovalchar.Text <> "UsrTab" Then
             ' Standard characteristics
-            For i = 0 To n
+            For i = 0 To n - 1
                 ' Percent maps to pixels as xo + p * wp / 100; for example, 50% gives 40 + 125 =
                 ' 165.
                 pt_start.X = xo + i * 100 / n * wp / 100

@@ -20,6 +20,17 @@ Public Class HostTests
     End Sub
 
     <Fact>
+    Public Sub ATeeShownWithNoBlockIsLeftEmpty()
+        Dim window As New Form
+        Dim panel As New TeeSplitterConf
+        window.Controls.Add(panel)
+        window.Show()
+        Assert.Null(panel.ControlContext)
+        Assert.Equal("", panel.txtdiameter.Text)
+        window.Close()
+    End Sub
+
+    <Fact>
     Public Sub ANumberTypedAndCommittedReachesTheBlockInTheChosenUnitAndLettersDoNotAppear()
         Dim window As Form = Open(SampleWith(), "DP1", "FenneVo38_0.DeltaPConf")
         Dim panel As DeltaPConf = window.Controls(0)

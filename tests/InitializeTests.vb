@@ -23,6 +23,23 @@ Public Class InitializeTests
     End Sub
 
     <Theory>
+    <InlineData("DP1", "FenneVo38_0.DeltaPConf", "DeltaP", 400.0)>
+    <InlineData("TEE1", "FenneVo38_0.TeeSplitterConf", "DeltaP", 400.0)>
+    <InlineData("DP1", "FenneVo38_0.DeltaPConf", "Flash3", 410.0)>
+    <InlineData("TEE1", "FenneVo38_0.TeeSplitterConf", "Flash3", 410.0)>
+    Public Sub InitializeTakesTheFlashOfAnUpstreamDeltaPOrInstantThreePhaseFlash(blockName As String, progId As String, upstreamType As String, temperature As Double)
+        Dim window As Form = Open(SampleWith("V1.mode = Instant | Dynamic, Instant", "V1.pflash3_instant(1).T = 410 K", "V1.pflash3_instant(1).P = 5 bar",
+                                             "V1.pflash3_instant(1).vf = 0.2", "V1.pflash3_instant(1).x(WATER) = 0.5", "V1.pflash3_instant(1).x(METHANOL) = 0.5",
+                                             "V1.pflash3_instant(1).y(WATER) = 0.2", "V1.pflash3_instant(1).y(METHANOL) = 0.8"), blockName, progId)
+        Dim panel As Object = window.Controls(0)
+        panel.ControlContext.Flowsheet.Resolve("V1").TypeName = upstreamType
+        Assert.Null(Answering(Clicking("OK"), Sub() Initialize(panel)))
+        Assert.Equal("Initialization run succeeded", panel.lblrunstat.Text)
+        Assert.Equal(temperature, CDbl(panel.ControlContext.pflash2(1).T.Value))
+        window.Close()
+    End Sub
+
+    <Theory>
     <InlineData("DP1", "FenneVo38_0.DeltaPConf")>
     <InlineData("TEE1", "FenneVo38_0.TeeSplitterConf")>
     <InlineData("EX1", "FenneVo38_0.ExpansionConf")>

@@ -76,6 +76,8 @@ Public Class ValveTests
         Assert.True(Enumerable.Range(yAtHalfStroke - 1, 3).Any(Function(y) graph.GetPixel(165, y).GetBrightness() < 0.3))
         ' The red dot sits at pos 40 %, vpos 40 %.
         Assert.Equal(Color.Red.ToArgb(), graph.GetPixel(140, 190).ToArgb())
+        ' The curve ends at 100 % stem (x = 290): nothing is drawn past it.
+        Assert.True(Enumerable.Range(30, 12).All(Function(y) graph.GetPixel(292, y).A = 0))
         window.Close()
     End Sub
 
