@@ -1,6 +1,57 @@
 Partial Class PSVConf
     Inherits DynamicsShared.UserControlBase
 
+    Friend WithEvents FrmMain As System.Windows.Forms.Panel
+    Public WithEvents cmdinitial As System.Windows.Forms.Button
+    Public WithEvents lblrunstat As System.Windows.Forms.Label
+    Public WithEvents cmdhelp As System.Windows.Forms.Button
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Public WithEvents Frmdim As System.Windows.Forms.GroupBox
+    Public WithEvents txtdiamout As System.Windows.Forms.TextBox
+    Public WithEvents cbodiamoutuom As System.Windows.Forms.ComboBox
+    Public WithEvents txtdiamin As System.Windows.Forms.TextBox
+    Public WithEvents cbodiaminuom As System.Windows.Forms.ComboBox
+    Public WithEvents cbodiamuom As System.Windows.Forms.ComboBox
+    Public WithEvents txtdiam As System.Windows.Forms.TextBox
+    Public WithEvents lbldiamout As System.Windows.Forms.Label
+    Public WithEvents lbldiamin As System.Windows.Forms.Label
+    Public WithEvents lbldiam As System.Windows.Forms.Label
+    Public WithEvents Frmpsvparam As System.Windows.Forms.GroupBox
+    Public WithEvents cboFlash As System.Windows.Forms.ComboBox
+    Public WithEvents cbovalchar As System.Windows.Forms.ComboBox
+    Public WithEvents cbovalidphases As System.Windows.Forms.ComboBox
+    Public WithEvents cbocomponentlist As System.Windows.Forms.ComboBox
+    Public WithEvents lblFlash As System.Windows.Forms.Label
+    Public WithEvents lblvalchar As System.Windows.Forms.Label
+    Public WithEvents lblvalidphase As System.Windows.Forms.Label
+    Public WithEvents lblcomponentlist As System.Windows.Forms.Label
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Public WithEvents Frame1 As System.Windows.Forms.GroupBox
+    Public WithEvents txtalpha1 As System.Windows.Forms.TextBox
+    Public WithEvents txtalpha2 As System.Windows.Forms.TextBox
+    Public WithEvents cboflwmeth As System.Windows.Forms.ComboBox
+    Public WithEvents txtkv As System.Windows.Forms.TextBox
+    Public WithEvents lblalpha1 As System.Windows.Forms.Label
+    Public WithEvents lblalpha2 As System.Windows.Forms.Label
+    Public WithEvents lblflwmeth As System.Windows.Forms.Label
+    Public WithEvents lblkv As System.Windows.Forms.Label
+    Public WithEvents FrmStag As System.Windows.Forms.GroupBox
+    Public WithEvents ChkInStagP As System.Windows.Forms.CheckBox
+    Public WithEvents cbostagcalc As System.Windows.Forms.ComboBox
+    Public WithEvents LblInStagP As System.Windows.Forms.Label
+    Public WithEvents lblStagCalc As System.Windows.Forms.Label
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Public WithEvents Frmvset As System.Windows.Forms.GroupBox
+    Public WithEvents cbopos2uom As System.Windows.Forms.ComboBox
+    Public WithEvents txtpos2 As System.Windows.Forms.TextBox
+    Public WithEvents cbopos1uom As System.Windows.Forms.ComboBox
+    Public WithEvents txtpos1 As System.Windows.Forms.TextBox
+    Public WithEvents cbopres4uom As System.Windows.Forms.ComboBox
+    Public WithEvents txtpres4 As System.Windows.Forms.TextBox
+    Public WithEvents cbopres3uom As System.Windows.Forms.ComboBox
+    Public WithEvents txtpres3 As System.Windows.Forms.TextBox
+    Public WithEvents cbopres2uom As System.Windows.Forms.ComboBox
     Public WithEvents txtpres2 As System.Windows.Forms.TextBox
     Public WithEvents cbopres1uom As System.Windows.Forms.ComboBox
     Public WithEvents txtpres1 As System.Windows.Forms.TextBox
