@@ -15,15 +15,15 @@ Public Module BaseADPRelFuncs
         Dim cnt As Short
         Dim pstream As Object
         Dim pblockdwn As Object
-        Dim ub As Short
+        Dim reply As Short
         Dim Oblock As Object
-        Dim istr As Object
+        Dim hierarchy As Object
         Dim strCurBkPath, pathvar, blockvar As String
         Dim StrLen As Short
         Dim lliquid As Boolean
         Dim lhierarchy As Boolean
 
-        Dim ivl As Object
+        Dim found As Object
         Dim npt As Short
 
         Dim upstream_block As New DynamicsShared.formUpstreamBlockName()
@@ -61,18 +61,18 @@ Public Module BaseADPRelFuncs
                 ' characters keeps only the parent path. For example, "H1.B1" gives StrLen = 3 and
                 ' the parent path "H1".
                 strCurBkPath = pathvar.ToString.Substring(0, StrLen - 1)
-                istr = ControlContext.activedocument.Flowsheet.resolve(strCurBkPath)
+                hierarchy = ControlContext.activedocument.Flowsheet.resolve(strCurBkPath)
             End If
         End If
         cnt = 0
-        ivl = False
+        found = False
         ' Walks upstream one block per pass. Each pass finds the stream feeding the current block,
         ' then steps to the block feeding that stream. The walk stops at a usable block, at a feed
         ' stream, at a plain stream block, or after 100 steps.
         Do
 
             If lhierarchy Then
-                s = istr.Streams
+                s = hierarchy.Streams
             Else
                 s = ControlContext.activedocument.Flowsheet.Streams
             End If
@@ -105,18 +105,18 @@ Public Module BaseADPRelFuncs
                     ' phase text of at most 11 characters means a single-phase setting. If this
                     ' block is single-phase, any listed upstream block will do. Otherwise the
                     ' upstream block must itself be two- or three-phase.
-                    ivl = Len(pblockdwn.ValidPhases.Value) > 11 Or Len(cbovalidphases.Text) <= 11
+                    found = Len(pblockdwn.ValidPhases.Value) > 11 Or Len(cbovalidphases.Text) <= 11
                 Case "radfrac", "petrofrac"
-                    ivl = True
-                ' Leaving here keeps ivl False, which sends the user to the upstream block picker.
+                    found = True
+                ' Leaving here keeps found False, which sends the user to the upstream block picker.
                 Case "materialstream", "polymerstream"
                     '*** Reached beginning of flowsheet. Ask user for substream.
                     Exit Do
             End Select
-        Loop Until ivl Or cnt = 100
+        Loop Until found Or cnt = 100
         ' When no usable upstream block was found, the user picks one. Cancelling aborts before
         ' any values are written.
-        If ivl = False Then
+        If found = False Then
             upstream_block.ControlContext = ControlContext
             upstream_block.ShowDialog()
             If upstream_block.bCancel Then
@@ -125,10 +125,10 @@ Public Module BaseADPRelFuncs
                 Return
             End If
             pblockdwn = upstream_block.Block
-            ivl = True
+            found = True
 
         End If
-        If cnt = 100 And ivl = False Then
+        If cnt = 100 And found = False Then
             Call DynamicsShared.VBUtils_class.ADMsgBox("Unknown FLOWSHEET structure", MsgBoxStyle.Information, Nothing)
             Exit Sub
         End If
@@ -140,7 +140,7 @@ Public Module BaseADPRelFuncs
 
 
         If lhierarchy Then
-            s = istr.Streams
+            s = hierarchy.Streams
         Else
             s = ControlContext.activedocument.Flowsheet.Streams
         End If
@@ -155,10 +155,10 @@ Public Module BaseADPRelFuncs
             End If
         Next sc
         ' An outlet stream that feeds another block means this block is not at the end of the
-        ' line. A reply of 7 is No, which cancels the run.
+        ' line. A reply of No cancels the run.
         If Oblock.outputConnected Then
-            ub = DynamicsShared.VBUtils_class.ADMsgBox("Warning: Block is not last in line" & Chr(13) & "Continue with run?", MsgBoxStyle.YesNo, Nothing)
-            If ub = 7 Then
+            reply = DynamicsShared.VBUtils_class.ADMsgBox("Warning: Block is not last in line" & Chr(13) & "Continue with run?", MsgBoxStyle.YesNo, Nothing)
+            If reply = MsgBoxResult.No Then
                 lblrunstat.Text = ""
                 Exit Sub
             End If

@@ -163,7 +163,7 @@
         Dim entry As Object
         Dim upstreammodel As Object = Nothing
         Dim upstreampipe As Object = Nothing
-        Dim strswitch As Short
+        Dim reply As Short
         ' A new dialog instance is created on each click.
         Dim formUpstreamBlockName As New DynamicsShared.formUpstreamBlockName
 
@@ -282,8 +282,8 @@
         ' An outlet stream that feeds another block means this block is not at the end of the
         ' line; the run goes on only if the user agrees.
         If downstream_stream.outputConnected Then
-            strswitch = DynamicsShared.VBUtils_class.ADMsgBox("Warning: Block is not last in line" & Chr(13) & "Continue with run?", MsgBoxStyle.YesNo)
-            If strswitch = MsgBoxResult.No Then
+            reply = DynamicsShared.VBUtils_class.ADMsgBox("Warning: Block is not last in line" & Chr(13) & "Continue with run?", MsgBoxStyle.YesNo)
+            If reply = MsgBoxResult.No Then
                 lblrunstat.Text = ""
                 Exit Sub
             End If

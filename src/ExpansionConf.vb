@@ -111,12 +111,12 @@ Option Explicit On
         Utils.ControlContext = ControlContext
         ' The window caption is set only on the first show.
         If Not blSized Then
-            Dim strcadtex As String
+            Dim strText As String
 
             Dim OCXHWND As Integer
             OCXHWND = Utils.GetOCXWhWnd(Me.Handle)
-            strcadtex = "Expansion Configure : " + ControlContext.name
-            DynamicsShared.VBConstants.SetWindowText(OCXHWND, strcadtex)
+            strText = "Expansion Configure : " + ControlContext.name
+            DynamicsShared.VBConstants.SetWindowText(OCXHWND, strText)
             blSized = True
         End If
 

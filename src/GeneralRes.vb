@@ -122,7 +122,7 @@ ControlError:
 
     Protected Overrides Sub UserControl_Show()
         On Error GoTo ControlError
-        Dim Code As String
+        Dim strText As String
         Dim hWnd As Integer
 
         ' Without a context with a path, the timer never starts and the labels keep their designer
@@ -137,8 +137,8 @@ ControlError:
         'Set dialog caption
         If blSized = False Then
             hWnd = Utils.GetOCXWhWnd(CInt(Me.Handle))
-            Code = ControlContext.TypeName & " Results : " & ControlContext.name
-            SetWindowText(hWnd, Code)
+            strText = ControlContext.TypeName & " Results : " & ControlContext.name
+            SetWindowText(hWnd, strText)
             blSized = True
         End If
 

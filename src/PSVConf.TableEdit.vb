@@ -5,11 +5,11 @@ Imports FenneVo.ADPUnits
 Partial Public Class PSVConf
     Inherits DynamicsShared.UserControlBase
 
-    Public Sub Table1_ValidateEdit(ByRef gridEdit As Infragistics.Win.UltraWinGrid.UltraGridCell, ByVal coloum As Integer, ByVal Row As Integer, ByVal saveChanges As Boolean)
+    Public Sub Table1_ValidateEdit(ByRef gridEdit As Infragistics.Win.UltraWinGrid.UltraGridCell, ByVal column As Integer, ByVal Row As Integer, ByVal saveChanges As Boolean)
         Dim datapoints As Integer, i As Integer
         Dim x As Object
         ' Column 1 holds positions; any other column is treated as the value column.
-        If (coloum = 1) Then
+        If (column = 1) Then
             x = ControlContext.Val.posx(Row)
         Else
             x = ControlContext.Val.cval(Row)

@@ -69,20 +69,20 @@ Public Class TeeSplitterConf
 
         'Initialize the TeeSplitter--using the 
         'ADPtools routine to find upstream pressures. 
-        Dim Initflash2, sbkstream, casstream, obstream As Object
-        Dim icase, npts As Short
-        Dim isthisit As Object
+        Dim Initflash2, thestream, streams, pstream As Object
+        Dim nstep, npts As Short
+        Dim found As Object
         Dim oblk, oupblk As Object
         Dim prevblock, findstr, flashtype As String
         Dim findup As Short
         Dim single_phase As Boolean
         Dim feed As New formUpstreamBlockName
-        Dim firstNOTemptryblock, secondnonemptytry As Object
+        Dim firstOutlet, secondOutlet As Object
 
         On Error GoTo vbhandler
 
-        firstNOTemptryblock = Nothing
-        secondnonemptytry = Nothing
+        firstOutlet = Nothing
+        secondOutlet = Nothing
         ''initialize
 
         If (ControlContext.Application.Simulation.Degrees <> 0) Then
@@ -118,20 +118,20 @@ Public Class TeeSplitterConf
             End If
         End If
 
-        icase = 0
-        isthisit = False
+        nstep = 0
+        found = False
 
         ' Each pass finds the stream that feeds oblk and steps to the block at that stream's
         ' inlet. The walk gives up after 100 steps.
         Do
             If (GotPath = True) Then
-                casstream = oupblk.Streams
+                streams = oupblk.Streams
             Else
-                casstream = ControlContext.activedocument.Flowsheet.Streams
+                streams = ControlContext.activedocument.Flowsheet.Streams
             End If
-            For Each sbkstream In casstream
-                If (sbkstream.outputConnected <> 0) Then
-                    If (oblk.Name = sbkstream.OutputblockPort.Parent.Name) Then
+            For Each thestream In streams
+                If (thestream.outputConnected <> 0) Then
+                    If (oblk.Name = thestream.OutputblockPort.Parent.Name) Then
                         Exit For
                     End If
                 End If
@@ -139,40 +139,40 @@ Public Class TeeSplitterConf
 
             ''if done--exit for, if not--set current block as computed instream block
             If (oblk.Name = ControlContext.Name) Then 'if look for flash from a stream entering FINbstream block
-                obstream = sbkstream
+                pstream = thestream
             End If
 
-            ' A stream with no inlet block ends the walk with isthisit still False. That leads to
+            ' A stream with no inlet block ends the walk with found still False. That leads to
             ' the upstream-block prompt.
-            If (sbkstream.inputconnected = 0) Then
-                oblk = sbkstream
+            If (thestream.inputconnected = 0) Then
+                oblk = thestream
                 Exit Do
             End If
 
-            oblk = sbkstream.InputblockPort.Parent
+            oblk = thestream.InputblockPort.Parent
 
-            icase = icase + 1
+            nstep = nstep + 1
 
             Select Case LCase(oblk.TypeName)
                 Case "rcstr", "psv", "psv2", "pipe2", "pipe3", "burstingdisk", "expansion", "orifice", "deltap", "tvalve", "flash2", "flash3", "mixer", "rcstr2", "rcstr3", "teemixer", "teesplitter", "valve"
                     ' "Vapor-Liquid" has 12 characters and "Vapor-Liquid-Liquid" has 19, so both
                     ' pass the > 11 test. An upstream block is accepted if it has one of those
                     ' settings, or if this tee's own setting is 11 characters or fewer.
-                    isthisit = Len(oblk.ValidPhases.Value) > 11 Or Len(cbovalidphases.Text) <= 11
+                    found = Len(oblk.ValidPhases.Value) > 11 Or Len(cbovalidphases.Text) <= 11
                 Case "radfrac", "petrofrac"
                     'special flash case
-                    isthisit = True
-                ' Reaching a stream block leaves isthisit False, so the user is asked to pick the
+                    found = True
+                ' Reaching a stream block leaves found False, so the user is asked to pick the
                 ' upstream block.
                 Case "materialstream", "polymerstream"
                     Exit Do
             End Select
 
-        Loop Until isthisit Or icase = 100
+        Loop Until found Or nstep = 100
 
         ' When no upstream block was found, the user chooses one. Cancelling stops before anything
         ' on the block is changed.
-        If (isthisit = False) Then
+        If (found = False) Then
             feed.ControlContext = ControlContext
             feed.ShowDialog()
             If feed.bCancel Then
@@ -181,33 +181,33 @@ Public Class TeeSplitterConf
                 Exit Sub
             End If
             oblk = feed.Block
-            isthisit = True
+            found = True
         End If
 
-        If (icase = 100 And isthisit = False) Then 'unknown flowsheet structure
+        If (nstep = 100 And found = False) Then 'unknown flowsheet structure
             VBUtils_class.ADMsgBox("Unknown FLOWSHEET structure", MsgBoxStyle.Information)
             Exit Sub
         End If
 
-        ControlContext.In_F.F.Value = obstream.F.Value
-        ControlContext.In_F.p.Value = obstream.p.Value
+        ControlContext.In_F.F.Value = pstream.F.Value
+        ControlContext.In_F.p.Value = pstream.p.Value
 
         'Look for the downstream FIN stream
         If (GotPath) Then
-            casstream = oupblk.Streams
+            streams = oupblk.Streams
         Else
-            casstream = ControlContext.activedocument.Flowsheet.Streams
+            streams = ControlContext.activedocument.Flowsheet.Streams
         End If
 
         ' Collects the first two outlet streams of this tee. Both are read in the check below,
         ' because Or evaluates both sides, so two connected outlets are expected here.
-        For Each sbkstream In casstream
-            If (sbkstream.inputconnected <> 0) Then
-                If (ControlContext.Name = sbkstream.InputblockPort.Parent.Name) Then ''look for upstream block of the newstream
-                    If firstNOTemptryblock Is Nothing Then
-                        firstNOTemptryblock = sbkstream
+        For Each thestream In streams
+            If (thestream.inputconnected <> 0) Then
+                If (ControlContext.Name = thestream.InputblockPort.Parent.Name) Then ''look for upstream block of the newstream
+                    If firstOutlet Is Nothing Then
+                        firstOutlet = thestream
                     Else
-                        secondnonemptytry = sbkstream
+                        secondOutlet = thestream
                         Exit For
                     End If
                 End If
@@ -216,10 +216,10 @@ Public Class TeeSplitterConf
 
         ''''WARN IF TEE IS NOT LOOKING FORWARD AFTER SPLITTER
 
-        If firstNOTemptryblock.outputConnected Or secondnonemptytry.outputConnected Then
-            Dim wn As Short
-            wn = VBUtils_class.ADMsgBox("Warning: Block is not last in line" & Chr(13) & "Continue with run?", MsgBoxStyle.YesNo)
-            If wn = MsgBoxResult.No Then
+        If firstOutlet.outputConnected Or secondOutlet.outputConnected Then
+            Dim reply As Short
+            reply = VBUtils_class.ADMsgBox("Warning: Block is not last in line" & Chr(13) & "Continue with run?", MsgBoxStyle.YesNo)
+            If reply = MsgBoxResult.No Then
                 lblrunstat.Text = ""
                 Exit Sub
             End If

@@ -120,7 +120,7 @@ Partial Public Class TvalveConf
         ' Create the dot diameter
         Dim DotSize As Integer = 10
         ' Half the diameter, so each dot is centred on its point: 10 / 2 = 5 px.
-        Dim Doft As Integer = CInt(DotSize / 2)
+        Dim DotOffset As Integer = CInt(DotSize / 2)
 
         ' Print the characteristics
         Chartext = "Valve Characteristics - " & cbovalchar.Text
@@ -218,14 +218,14 @@ Partial Public Class TvalveConf
             For i = 1 To Me.ControlContext.Val.npts.value
                 pt_start.X = xo + Me.ControlContext.Val.posx(i).Value * wp / 100
                 pt_start.Y = yo + hp - Me.ControlContext.Val.cval(i).Value * hp / 100
-                gr.FillEllipse(New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(128, 128, 128)), pt_start.X - Doft, pt_start.Y - Doft, DotSize, DotSize)
+                gr.FillEllipse(New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(128, 128, 128)), pt_start.X - DotOffset, pt_start.Y - DotOffset, DotSize, DotSize)
             Next i
 
         End If
         ' Draw the current valve position
         pt_start.X = xo + Me.ControlContext.pos.Value * wp / 100
         pt_start.Y = yo + hp - Me.ControlContext.vpos.Value * hp / 100
-        gr.FillEllipse(New System.Drawing.SolidBrush(System.Drawing.Color.Red), pt_start.X - Doft, pt_start.Y - Doft, DotSize, DotSize)
+        gr.FillEllipse(New System.Drawing.SolidBrush(System.Drawing.Color.Red), pt_start.X - DotOffset, pt_start.Y - DotOffset, DotSize, DotSize)
 
         Me.pctGraphChar.Image = bm
         Me.pctGraphChar.Refresh()
@@ -237,22 +237,18 @@ Partial Public Class TvalveConf
         Me.Frame3.Visible = True
     End Sub
     Private Sub CmdUDiag_Click() Handles cmdUDiag.Click
-        Dim xxx As Short
         Dim chrOK As Boolean
-        Dim ctrl As Infragistics.Win.UltraWinGrid.UltraGrid
         Dim i As Short
         ' dontdoit is set only while a message box is open, so a click arriving then skips
         ' validation and just shows the graph.
         If (dontdoit) Then GoTo showlbl
         chrOK = True
-        ctrl = Me.UltraGrid_Grdusrtab
-        With ctrl
+        With Me.UltraGrid_Grdusrtab
             If .Rows.Count >= 2 Then
                 ' Rows 1 to Count-2 are each compared with the next, so the check covers rows 1 to
                 ' Count-1 and row 0 is never checked.
-                xxx = .Rows.Count - 2
 
-                For i = 1 To xxx
+                For i = 1 To .Rows.Count - 2
                     ' Both columns must be non-decreasing down the table; Val turns blank or
                     ' non-numeric text into 0.
                     If Val(.Rows(i).Cells(1).Value) > Val(.Rows(i + 1).Cells(1).Value) Or Val(.Rows(i).Cells(2).Value) > Val(.Rows(i + 1).Cells(2).Value) Then

@@ -32,7 +32,7 @@ Partial Public Class TvalveConf
     '   USER PROCEDURES
     '-----------------------------------------------------------------------------------------------
     Protected Overrides Sub UserControl_Show()
-        Dim ret_long As Integer
+        Dim hwnd As Integer
         If ControlContext Is Nothing Then
             Exit Sub
         End If
@@ -43,8 +43,8 @@ Partial Public Class TvalveConf
         Utils.ControlContext = Me.ControlContext
         ' The window title is set only on the first show. Later shows reuse it.
         If Not blSized Then
-            ret_long = Utils.GetOCXWhWnd(Me.Handle)
-            DynamicsShared.VBConstants.SetWindowText(ret_long, ("TValve Configure : " + ControlContext.name))
+            hwnd = Utils.GetOCXWhWnd(Me.Handle)
+            DynamicsShared.VBConstants.SetWindowText(hwnd, ("TValve Configure : " + ControlContext.name))
             blSized = True
         End If
         ' The warning and edit flags are reset on every show so state from an earlier session does

@@ -15,11 +15,11 @@ Partial Public Class TvalveConf
         End If
     End Sub
 
-    Public Sub Table1_ValidateEdit(ByRef gridEdit As UltraGridCell, ByVal coloum As Integer, ByVal Row As Integer, ByVal saveChanges As Boolean)
+    Public Sub Table1_ValidateEdit(ByRef gridEdit As UltraGridCell, ByVal column As Integer, ByVal Row As Integer, ByVal saveChanges As Boolean)
 
         Dim val
         Dim loc As Integer
-        If coloum = 1 Then
+        If column = 1 Then
             val = ControlContext.Val.posx(Row)
         Else
             val = ControlContext.Val.cval(Row)
