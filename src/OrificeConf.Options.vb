@@ -82,8 +82,6 @@ Partial Class OrificeConf
     ''' changed in code.
     ''' </summary>
     Private Sub cbocomponentlist_Click() Handles cbocomponentlist.SelectedIndexChanged
-        ' ControlContext is typed Object, so this member call is late-bound and only resolved at
-        ' run time.
         ControlContext.ComponentList.Value = cbocomponentlist.Text
     End Sub
 

@@ -6,11 +6,7 @@ Partial Public Class OrificeConf
     'UserControl1 overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()>
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-        ' The Finally makes the base Dispose run even if disposing the container throws, so the
-        ' control's own window handle is still released.
         Try
-            ' When disposing is False the call comes from the finalizer, so other managed objects
-            ' must not be touched and only the base cleanup runs.
             If disposing AndAlso components IsNot Nothing Then
                 components.Dispose()
             End If
@@ -23,10 +19,6 @@ Partial Public Class OrificeConf
     Private components As System.ComponentModel.IContainer
 
 #Region " Class Constructor/Destructors"
-    ''' <summary>
-    ''' The WithEvents control fields stay Nothing until InitializeComponent creates them, so no
-    ''' control may be touched before that call.
-    ''' </summary>
     Public Sub New()
 
         MyBase.New()
@@ -51,10 +43,6 @@ Partial Public Class OrificeConf
 
 #Region " Method/Function Definitions"
 
-    ''' <summary>
-    ''' Dim at class level declares a Private field; it stays Nothing until assigned, so using it
-    ''' before then throws NullReferenceException.
-    ''' </summary>
     Dim Utils As DynamicsShared.VBUtils_class
 #End Region
 

@@ -17,7 +17,6 @@ Partial Public Class PSVConf
         Dim CurrentPen As New System.Drawing.Pen(System.Drawing.Color.Black, 3)
 
         Dim cptsize As Integer = 10
-        ' Integer division result: 10/2 gives 5, so each dot is centred by offsetting 5 pixels.
         Dim cptrad As Integer = cptsize / 2 'point radius
 
 

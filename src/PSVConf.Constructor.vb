@@ -7,9 +7,6 @@ Partial Public Class PSVConf
     Private ultraDataSource_General As New Infragistics.Win.UltraWinDataSource.UltraDataSource()
     Private _saveChange As Boolean = True
     Private _saveChangeforUltraGrid_Grdusrtab As Boolean = True
-    ''' <summary>
-    ''' Shared and ReadOnly, so every instance uses the same default font name and size.
-    ''' </summary>
     Public Shared ReadOnly FontName As String = "Cambria"
     Public Shared ReadOnly FontSize As Single = 12
 
@@ -25,8 +22,6 @@ Partial Public Class PSVConf
                 components.Dispose()
             End If
         Finally
-            ' Runs in Finally so the base control is still disposed even if disposing the
-            ' components throws.
             MyBase.Dispose(disposing)
         End Try
     End Sub

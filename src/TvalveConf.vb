@@ -32,19 +32,11 @@ Partial Public Class TvalveConf
 	Private Utils As DynamicsShared.VBUtils_class
 	Const colwidth As Short = 1200
 	Const idxwidth As Short = 400
-	''' <summary>
-	''' A field initializer, so this data source exists before the constructor body calls
-	''' InitializeComponent.
-	''' </summary>
 	Dim ultraDataSource_General As Infragistics.Win.UltraWinDataSource.UltraDataSource = New Infragistics.Win.UltraWinDataSource.UltraDataSource
 
 	Private _saveChange As Boolean = True
 	Private _saveChangeforUltraGrid_Grdusrtab As Boolean = True
 
-	''' <summary>
-	''' Every designer control field stays Nothing until InitializeComponent has run, so no code in
-	''' the constructor may touch them before this call.
-	''' </summary>
 	Public Sub New()
 		InitializeComponent()
 	End Sub
@@ -52,11 +44,7 @@ Partial Public Class TvalveConf
 	'UserControl overrides dispose to clean up the component list.
 	<System.Diagnostics.DebuggerNonUserCode()>
 	Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-		' Try/Finally makes the base Dispose run even if disposing the designer components throws,
-		' so the base control is always released.
 		Try
-			' When disposing is False the call comes from the finalizer, so managed objects are
-			' left alone. The components container may also be Nothing if the designer added none.
 			If disposing AndAlso components IsNot Nothing Then
 				components.Dispose()
 			End If
