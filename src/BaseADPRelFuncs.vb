@@ -157,7 +157,7 @@ Public Module BaseADPRelFuncs
         ' An outlet stream that feeds another block means this block is not at the end of the
         ' line. A reply of No cancels the run.
         If Oblock.outputConnected Then
-            reply = DynamicsShared.VBUtils_class.ADMsgBox("Warning: Block is not last in line" & Chr(13) & "Continue with run?", MsgBoxStyle.YesNo, Nothing)
+            reply = DynamicsShared.VBUtils_class.ADMsgBox("Warning: Block is not last in line" & vbCr & "Continue with run?", MsgBoxStyle.YesNo, Nothing)
             If reply = MsgBoxResult.No Then
                 lblrunstat.Text = ""
                 Exit Sub
@@ -349,7 +349,7 @@ note1:
 errhandler:
         ' Only errors raised before the switch to Resume Next arrive here.
         If Err.Number Then
-            Call DynamicsShared.VBUtils_class.ADMsgBox("Error occured when setting-up the " & ControlContext.TypeName & Chr(13) & Chr(10) & Err.Description, MsgBoxStyle.Critical, Nothing)
+            Call DynamicsShared.VBUtils_class.ADMsgBox("Error occured when setting-up the " & ControlContext.TypeName & vbCrLf & Err.Description, MsgBoxStyle.Critical, Nothing)
         End If
 
     End Sub

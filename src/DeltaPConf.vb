@@ -282,7 +282,7 @@
         ' An outlet stream that feeds another block means this block is not at the end of the
         ' line; the run goes on only if the user agrees.
         If downstream_stream.outputConnected Then
-            reply = DynamicsShared.VBUtils_class.ADMsgBox("Warning: Block is not last in line" & Chr(13) & "Continue with run?", MsgBoxStyle.YesNo)
+            reply = DynamicsShared.VBUtils_class.ADMsgBox("Warning: Block is not last in line" & vbCr & "Continue with run?", MsgBoxStyle.YesNo)
             If reply = MsgBoxResult.No Then
                 lblrunstat.Text = ""
                 Exit Sub
@@ -487,7 +487,7 @@ cmdinitial_Click_Error:
 
         ' Reached only from errors raised before On Error Resume Next.
         If Err.Number <> 0 Then
-            DynamicsShared.VBUtils_class.ADMsgBox("Error occured when setting-up the Delta-P" & Chr(13) & Chr(10) & Err.Description, MsgBoxStyle.Critical)
+            DynamicsShared.VBUtils_class.ADMsgBox("Error occured when setting-up the Delta-P" & vbCrLf & Err.Description, MsgBoxStyle.Critical)
         End If
     End Sub
 

@@ -122,7 +122,7 @@ Partial Public Class PSVConf
             For i = 1 To ControlContext.Val.npts.Value
                 xyorigin.X = orgx + ControlContext.Val.posx(i).Value * charw / 100
                 xyorigin.Y = orgy + charh - ControlContext.Val.cval(i).Value * charh / 100
-                gp.FillEllipse(New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(128, 128, 128)), xyorigin.X - cptrad, xyorigin.Y - cptrad, cptsize, cptsize)
+                gp.FillEllipse(New System.Drawing.SolidBrush(System.Drawing.Color.Gray), xyorigin.X - cptrad, xyorigin.Y - cptrad, cptsize, cptsize)
             Next i
         End If
 

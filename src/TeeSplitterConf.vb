@@ -218,7 +218,7 @@ Public Class TeeSplitterConf
 
         If firstOutlet.outputConnected Or secondOutlet.outputConnected Then
             Dim reply As Short
-            reply = VBUtils_class.ADMsgBox("Warning: Block is not last in line" & Chr(13) & "Continue with run?", MsgBoxStyle.YesNo)
+            reply = VBUtils_class.ADMsgBox("Warning: Block is not last in line" & vbCr & "Continue with run?", MsgBoxStyle.YesNo)
             If reply = MsgBoxResult.No Then
                 lblrunstat.Text = ""
                 Exit Sub
@@ -447,7 +447,7 @@ Public Class TeeSplitterConf
 
 vbhandler:
         If Err.Number <> 0 Then
-            VBUtils_class.ADMsgBox("Error occured when setting-up the TeeSplitter" & Chr(13) & Chr(10) & Err.Description, MsgBoxStyle.Critical)
+            VBUtils_class.ADMsgBox("Error occured when setting-up the TeeSplitter" & vbCrLf & Err.Description, MsgBoxStyle.Critical)
         End If
 
     End Sub

@@ -218,7 +218,7 @@ Partial Public Class TvalveConf
             For i = 1 To Me.ControlContext.Val.npts.value
                 pt_start.X = xo + Me.ControlContext.Val.posx(i).Value * wp / 100
                 pt_start.Y = yo + hp - Me.ControlContext.Val.cval(i).Value * hp / 100
-                gr.FillEllipse(New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(128, 128, 128)), pt_start.X - DotOffset, pt_start.Y - DotOffset, DotSize, DotSize)
+                gr.FillEllipse(New System.Drawing.SolidBrush(System.Drawing.Color.Gray), pt_start.X - DotOffset, pt_start.Y - DotOffset, DotSize, DotSize)
             Next i
 
         End If
