@@ -149,7 +149,7 @@
 
     Private Sub cmdinitial_Click() Handles cmdinitial.Click
         'Initialize the block
-        Dim bIsUserSelectedBlock As Boolean
+        Dim bInHierarchy As Boolean
         Dim T3Phase As Boolean
         Dim pdflash As Object = Nothing
 
@@ -161,8 +161,7 @@
         Dim nstep As Short
         Dim pipeint As Short
         Dim entry As Object
-        Dim upstreammodel As Object = Nothing
-        Dim upstreampipe As Object = Nothing
+        Dim parentModel As Object = Nothing
         Dim reply As Short
         ' A new dialog instance is created on each click.
         Dim formUpstreamBlockName As New DynamicsShared.formUpstreamBlockName
@@ -185,13 +184,13 @@
         Dim currentblocklongpath As String = "BLOCKS(""" & entry.Name & """)"
         ' A path equal to neither the bare name nor BLOCKS("name") means the block sits inside a
         ' sub-model, so streams are searched in that model instead of the flowsheet.
-        bIsUserSelectedBlock = (StrComp(currentblockpath, entry.Name, CompareMethod.Text) <> 0 AndAlso StrComp(currentblockpath, currentblocklongpath, CompareMethod.Text) <> 0)
-        If bIsUserSelectedBlock Then
-            Dim doIndex As Short = InStrRev(currentblockpath, ".")
+        bInHierarchy = (StrComp(currentblockpath, entry.Name, CompareMethod.Text) <> 0 AndAlso StrComp(currentblockpath, currentblocklongpath, CompareMethod.Text) <> 0)
+        If bInHierarchy Then
+            Dim dotIndex As Short = InStrRev(currentblockpath, ".")
             ' Drops the last dotted segment to get the containing model; for "Sub1.B2", InStrRev
             ' gives 5 and Substring(0, 4) gives "Sub1".
-            Dim modelPath As String = currentblockpath.ToString.Substring(0, doIndex - 1)
-            upstreammodel = ControlContext.activedocument.Flowsheet.resolve(modelPath)
+            Dim modelPath As String = currentblockpath.ToString.Substring(0, dotIndex - 1)
+            parentModel = ControlContext.activedocument.Flowsheet.resolve(modelPath)
         End If
 
         nstep = 0
@@ -199,8 +198,8 @@
         ' Walks upstream one block per pass: find the stream feeding entry, then step to that
         ' stream's source block, until a block with usable flash data is met.
         Do
-            If bIsUserSelectedBlock Then
-                streams = upstreammodel.Streams
+            If bInHierarchy Then
+                streams = parentModel.Streams
             Else
                 streams = ControlContext.activedocument.Flowsheet.Streams
             End If
@@ -263,8 +262,8 @@
         ControlContext.In_F.F.Value = upstream.F.Value
         ControlContext.In_F.p.Value = upstream.p.Value
 
-        If bIsUserSelectedBlock Then
-            streams = upstreammodel.Streams
+        If bInHierarchy Then
+            streams = parentModel.Streams
         Else
             streams = ControlContext.activedocument.Flowsheet.Streams
         End If

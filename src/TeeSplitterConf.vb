@@ -3,7 +3,6 @@ Imports DynamicsShared
 Public Class TeeSplitterConf
     Inherits UserControlBase
 
-    Const debugout As Short = 1
     Public Event ControlContextChange()
 
     Dim m_controlcontext As Object
